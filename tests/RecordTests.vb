@@ -1,0 +1,42 @@
+Public Class RecordTests
+  Private r As New Record()
+
+  Public Sub New()
+    r.record(100, "Nancy", "Brown", -24.54)
+  End Sub
+
+  <Fact()> Public Sub FillsRecord()
+    Assert.Equal(100, r.propertyAccount)
+    Assert.Equal("Nancy", r.propertyFirstName)
+    Assert.Equal("Brown", r.propertyLastName)
+    Assert.Equal("-24.54", r.propertyBalance)
+    Assert.Equal(250, r.size)
+  End Sub
+
+  <Fact()> Public Sub ClearsRecord()
+    r.record()
+    Assert.Equal(0, r.propertyAccount)
+    Assert.Equal("", r.propertyFirstName)
+    Assert.Equal("", r.propertyLastName)
+    Assert.Equal("0", r.propertyBalance)
+  End Sub
+
+  <Fact()> Public Sub EditsBalanceAsText()
+    r.propertyBalance = "12.5"
+    Assert.Equal("12.5", r.propertyBalance)
+    Assert.Throws(Of InvalidCastException)(Sub() r.propertyBalance = "")
+    Assert.Equal("12.5", r.propertyBalance)
+  End Sub
+
+  <Fact()> Public Sub PersistsRecord()
+    Dim s As New Runtime.Serialization.DataContractSerializer(GetType(Record))
+    Dim m As New IO.MemoryStream()
+    s.WriteObject(m, r)
+    m.Position = 0
+    Dim c As Record = s.ReadObject(m)
+    Assert.Equal(100, c.propertyAccount)
+    Assert.Equal("Nancy", c.propertyFirstName)
+    Assert.Equal("Brown", c.propertyLastName)
+    Assert.Equal("-24.54", c.propertyBalance)
+  End Sub
+End Class 'RecordTests
