@@ -5,11 +5,15 @@ Public Class RecordTests
     r.record(100, "Nancy", "Brown", -24.54)
   End Sub
 
+  Private Sub AssertFilled(ByVal x As Record)
+    Assert.Equal(100, x.propertyAccount)
+    Assert.Equal("Nancy", x.propertyFirstName)
+    Assert.Equal("Brown", x.propertyLastName)
+    Assert.Equal("-24.54", x.propertyBalance)
+  End Sub
+
   <Fact()> Public Sub FillsRecord()
-    Assert.Equal(100, r.propertyAccount)
-    Assert.Equal("Nancy", r.propertyFirstName)
-    Assert.Equal("Brown", r.propertyLastName)
-    Assert.Equal("-24.54", r.propertyBalance)
+    AssertFilled(r)
     Assert.Equal(250, r.size)
   End Sub
 
@@ -34,9 +38,6 @@ Public Class RecordTests
     s.WriteObject(m, r)
     m.Position = 0
     Dim c As Record = s.ReadObject(m)
-    Assert.Equal(100, c.propertyAccount)
-    Assert.Equal("Nancy", c.propertyFirstName)
-    Assert.Equal("Brown", c.propertyLastName)
-    Assert.Equal("-24.54", c.propertyBalance)
+    AssertFilled(c)
   End Sub
 End Class 'RecordTests
